@@ -134,7 +134,7 @@ Public Class Dialog1
     End Sub
 
     Sub Dialog1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim filePath As String = "D:\Onedrive\OneDrive - campus.example\My_Design\NX_DATA\MACRO\Export_To_Excel\Excel_Template\SARF_KODLAR.csv"
+        Dim filePath As String = If(Environment.GetEnvironmentVariable("SARF_KODLAR_CSV"), "D:\Onedrive\OneDrive - campus.example\My_Design\NX_DATA\MACRO\Export_To_Excel\Excel_Template\SARF_KODLAR.csv")
 
         ' CSV verilerini ListBox'a yükle
         LoadCSVDataToListBox(filePath, ListBox1)
