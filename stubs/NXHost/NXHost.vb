@@ -1,7 +1,6 @@
 ' Stands in for the CAD system's part: loads a journal DLL, preselects a body, runs the journal's
 ' Main as the CAD system does, then prints the body's attributes as "title = value".
 ' Usage: NXHost.exe JOURNAL.dll [--no-selection]
-Imports System.Reflection
 
 Module NXHost
     <STAThread>

@@ -1,5 +1,4 @@
 ' Stands in for the CAD system's NXOpen API: only what the journal and the host stand-in call.
-Imports System.Collections.Generic
 
 Public Class UI
     Private Shared ReadOnly theUI As New UI()
