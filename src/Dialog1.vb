@@ -27,8 +27,9 @@ Public Class Dialog1
 
                 Dim columns() As String = line.Split(";"c)
 
-                ' Each data line needs at least two semicolon fields, e.g. "C45 ; Steel" becomes
-                ' "C45 - Steel".
+                ' A line with fewer than two semicolon fields, such as a blank line, is skipped;
+                ' "C45 ; Steel" becomes "C45 - Steel".
+                If columns.Length < 2 Then Continue While
                 Dim dataToAdd As String = columns(0).Trim() & " - " & columns(1).Trim()
 
                 ' İki değeri ListBox'a ekle

@@ -2,7 +2,7 @@
 ''' Each test runs the journal's Main as the host does and works the modal dialog from the message loop.
 ''' </summary>
 Public Class JournalTests
-    Private Const Csv As String = "KOD;MALZEME" & vbLf & " 1.0503 ; C45 " & vbLf & "1.2379;X153CrMoV12" & vbLf & "K1;Alaşım - Özel" & vbLf
+    Private Const Csv As String = "KOD;MALZEME" & vbLf & " 1.0503 ; C45 " & vbLf & vbLf & "NOT" & vbLf & "1.2379;X153CrMoV12" & vbLf & "K1;Alaşım - Özel" & vbLf & vbLf
 
     ''' <summary>
     ''' Preselects the given objects, points SARF_KODLAR_CSV at Csv and calls Main; once the dialog is
@@ -65,7 +65,7 @@ Public Class JournalTests
     End Sub
 
     <Fact>
-    Sub MaterialList_SkipsHeader_AndListsTrimmedCodeDashNameInFileOrder()
+    Sub MaterialList_SkipsHeaderAndLinesWithoutSemicolon_AndListsTrimmedCodeDashNameInFileOrder()
         Dim listed As String() = Nothing
         RunJournal(Sub(dialog) listed = Items(dialog))
 
